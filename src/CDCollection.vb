@@ -1,0 +1,78 @@
+Public Class CDCollection
+
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click
+        ArtistTextBox.Text = ""
+        IDTextBox.Text = ""
+        TitleTextBox.Text = ""
+    End Sub
+
+    Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+        Dim JalmeTia As String = IDTextBox.Text
+        Dim GaldalioArtist As String = ArtistTextBox.Text
+        Dim GaldalioTitle As String = TitleTextBox.Text
+
+        If JalmeTia = "" Or GaldalioArtist = "" Or GaldalioTitle = "" Then
+            MessageBox.Show("You must enter all information", "JalmeTia Database", _
+             MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+
+            ' This relative path resolves against the working directory and must match the name
+            ' the search opens; AppendText creates the file if it is missing.
+            Dim GaldalioStream As IO.StreamWriter = IO.File.AppendText("cddb.txt")
+            ' Each record is ID, five spaces, artist, five spaces, title; the search depends on
+            ' the ID being first.
+            GaldalioStream.WriteLine(JalmeTia & Space(5) & GaldalioArtist & Space(5) & GaldalioTitle)
+            MessageBox.Show("Your CD has been added to the collection.", "JalmeTia Database", _
+            MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' The file stays open until the confirmation message is dismissed.
+            GaldalioStream.Close()
+        End If
+        ' Fields are cleared on both branches, so rejected input is discarded too.
+        ArtistTextBox.Text = ""
+        IDTextBox.Text = ""
+        TitleTextBox.Text = ""
+        IDTextBox.Focus()
+    End Sub
+
+
+    Private Sub SearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
+        Dim GaldalioLine As String
+        Dim GaldalioID As String
+
+        If IO.File.Exists("cddb.txt") Then
+            Dim GaldalioStream As IO.StreamReader = IO.File.OpenText("cddb.txt")
+            Do While GaldalioStream.Peek <> -1
+                GaldalioLine = GaldalioStream.ReadLine()
+                GaldalioID = IDTextBox.Text
+                ' Prefix match: an empty ID matches every line, and ID "1" also matches a line
+                ' starting "12".
+                If GaldalioLine.StartsWith(GaldalioID) Then
+                    MessageBox.Show(GaldalioLine & Space(4) & " is part of your collection", "Search Result", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+
+            Loop
+            GaldalioStream.Close()
+        Else
+            MessageBox.Show("The file does not exist.", "JalmeTia Database", _
+            MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+        End If
+        IDTextBox.Focus()
+        IDTextBox.SelectAll()
+
+    End Sub
+    'Procedure that creates a new form and shows it
+    Private Sub InstructMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstructMenuItem.Click
+        Dim GaldalioForm As New Form
+
+        'using ShowDialog does not allow user to click off form
+        GaldalioForm.ShowDialog()
+    End Sub
+
+
+End Class
