@@ -19,7 +19,7 @@ Public Class CDCollectionTests
     End Sub
 
     ' Runs the action while a timer closes every other form that opens, and returns
-    ' "caption|text" for each message box and "caption|modal" for each plain form.
+    ' "caption|text" for each message box and "caption|modal=True or False" for each plain form.
     Private Function Shown(ByVal action As Action, Optional ByVal known As Form = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim closer As New Timer With {.Interval = 50}
