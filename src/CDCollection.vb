@@ -11,25 +11,25 @@ Public Class CDCollection
     End Sub
 
     Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
-        Dim JalmeTia As String = IDTextBox.Text
-        Dim GaldalioArtist As String = ArtistTextBox.Text
-        Dim GaldalioTitle As String = TitleTextBox.Text
+        Dim ID As String = IDTextBox.Text
+        Dim Artist As String = ArtistTextBox.Text
+        Dim Title As String = TitleTextBox.Text
 
-        If JalmeTia = "" Or GaldalioArtist = "" Or GaldalioTitle = "" Then
+        If ID = "" Or Artist = "" Or Title = "" Then
             MessageBox.Show("You must enter all information", "JalmeTia Database", _
              MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
 
             ' This relative path resolves against the working directory and must match the name
             ' the search opens; AppendText creates the file if it is missing.
-            Dim GaldalioStream As IO.StreamWriter = IO.File.AppendText("cddb.txt")
+            Dim Writer As IO.StreamWriter = IO.File.AppendText("cddb.txt")
             ' Each record is ID, five spaces, artist, five spaces, title; the search depends on
             ' the ID being first.
-            GaldalioStream.WriteLine(JalmeTia & Space(5) & GaldalioArtist & Space(5) & GaldalioTitle)
+            Writer.WriteLine(ID & Space(5) & Artist & Space(5) & Title)
             MessageBox.Show("Your CD has been added to the collection.", "JalmeTia Database", _
             MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' The file stays open until the confirmation message is dismissed.
-            GaldalioStream.Close()
+            Writer.Close()
         End If
         ' Fields are cleared on both branches, so rejected input is discarded too.
         ArtistTextBox.Text = ""
