@@ -40,23 +40,23 @@ Public Class CDCollection
 
 
     Private Sub SearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
-        Dim GaldalioLine As String
-        Dim GaldalioID As String
+        Dim Line As String
+        Dim ID As String
 
         If IO.File.Exists("cddb.txt") Then
-            Dim GaldalioStream As IO.StreamReader = IO.File.OpenText("cddb.txt")
-            Do While GaldalioStream.Peek <> -1
-                GaldalioLine = GaldalioStream.ReadLine()
-                GaldalioID = IDTextBox.Text
+            Dim Reader As IO.StreamReader = IO.File.OpenText("cddb.txt")
+            Do While Reader.Peek <> -1
+                Line = Reader.ReadLine()
+                ID = IDTextBox.Text
                 ' Prefix match: an empty ID matches every line, and ID "1" also matches a line
                 ' starting "12".
-                If GaldalioLine.StartsWith(GaldalioID) Then
-                    MessageBox.Show(GaldalioLine & Space(4) & " is part of your collection", "Search Result", _
+                If Line.StartsWith(ID) Then
+                    MessageBox.Show(Line & Space(4) & " is part of your collection", "Search Result", _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
             Loop
-            GaldalioStream.Close()
+            Reader.Close()
         Else
             MessageBox.Show("The file does not exist.", "JalmeTia Database", _
             MessageBoxButtons.OK, MessageBoxIcon.Information)
