@@ -68,10 +68,10 @@ Public Class CDCollection
     End Sub
     'Procedure that creates a new form and shows it
     Private Sub InstructMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstructMenuItem.Click
-        Dim GaldalioForm As New Form
+        Dim InstructForm As New Form
 
         'using ShowDialog does not allow user to click off form
-        GaldalioForm.ShowDialog()
+        InstructForm.ShowDialog()
     End Sub
 
 
